@@ -30,7 +30,8 @@ Public NotInheritable Class BoardLink
     ''' <summary>Runs the forms' messages and timers for ms milliseconds, then returns what Form1 wrote.</summary>
     Public Function Read(Optional ByVal ms As Integer = 300) As String
         Pump(ms)
-        Return board.ReadExisting()
+        ' Under Mono, ReadExisting with nothing waiting blocks until something comes.
+        Return If(board.BytesToRead > 0, board.ReadExisting(), "")
     End Function
 
     Public Sub Send(ByVal frame As String)
