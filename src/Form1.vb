@@ -56,10 +56,16 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Timer1 is enabled only while connected. It does work only while periodic sampling runs,
-    ''' which the "Stop" caption shows.
+    ''' Timer1 is enabled only while connected. Apart from handing on received bytes under Mono, it
+    ''' does work only while periodic sampling runs, which the "Stop" caption shows.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+
+        ' Mono never raises DataReceived, so the bytes waiting in the port are handed to its
+        ' handler here, in the order they came.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Me.SerialPort1.BytesToRead > 0 Then
+            SerialPort1_DataReceived(Me.SerialPort1, Nothing)
+        End If
 
         If Me.cmdPeriod_Run.Text = "Stop" Then
             timer1_TT0r = timer1_TT0r + 1
