@@ -10,5 +10,5 @@ socat "PTY,link=$port,raw,echo=0,ignoreeof" \
   EXEC:"mono stubs/Board/bin/Debug/net48/Board.exe stubs/Board/inputs.txt" &
 board=$!
 trap 'kill $board 2>/dev/null' EXIT
-while [ ! -e "$port" ]; do sleep 0.1; done
+while [ ! -e "$port" ]; do kill -0 "$board"; sleep 0.1; done
 LD_PRELOAD="$PWD/stubs/SerialAdapter/libptyserial.so" mono src/bin/Debug/net48/adcStream.exe
