@@ -21,7 +21,7 @@ Public Class Form1
     Dim buf_cnt As Short
     ''' <summary>
     ''' Set to 1 when '&gt;' is seen in the current chunk. It is cleared once that frame has been
-    ''' analysed.
+    ''' analysed, and when a '&lt;' starts another frame.
     ''' </summary>
     Dim rx_set As Short
     Dim c As Short
@@ -136,10 +136,15 @@ Public Class Form1
         Else
 
             ' PortName can only be set while the port is closed, so it has to come before Open. An
-            ' empty or unknown name makes Open throw.
-            Me.SerialPort1.PortName = Me.cboPort.Text
-            Me.SerialPort1.ReadTimeout = 500
-            Me.SerialPort1.Open()
+            ' empty or unknown name makes Open throw: the message is shown and nothing changes.
+            Try
+                Me.SerialPort1.PortName = Me.cboPort.Text
+                Me.SerialPort1.ReadTimeout = 500
+                Me.SerialPort1.Open()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End Try
 
 
             Me.cboPort.Enabled = False
@@ -196,6 +201,7 @@ Public Class Form1
                     ' STX Start Byte Defined Follow by count and data
                     ' <^n#>
                     buf_cnt = 0
+                    rx_set = 0
                 End If
                 ' The '>' still sets rx_set even when the buffer is full and the character itself
                 ' is not stored.
@@ -268,7 +274,9 @@ Public Class Form1
         ' Full scale of 1023 counts maps to 5.0 V. For example, hex 01FF is 511, and 511 * 5 /
         ' 1023 gives about 2.498 V.
         vRef = 5.0
-        Do Until Chr(rxBuf(5 + i)) = ">" Or i >= 100
+        ' A record at i reads up to rxBuf(10 + i), and rxBuf(100) is never written, so the last
+        ' record that can be whole starts at i = 84.
+        Do Until Chr(rxBuf(5 + i)) = ">" Or i >= 90
             port = -1
             channel = -1
 
@@ -798,9 +806,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Shared by all row buttons, told apart by control name. port becomes 1 only when the clicked
-    ''' button turns on. Run is therefore enabled or disabled by this click alone, so switching any
-    ''' row off disables Run even if other rows are still on.
+    ''' Shared by all row buttons, told apart by control name. port becomes 1 when the clicked
+    ''' button turns on or any row is still on; Run is enabled only then.
     ''' </summary>
     Private Sub cmdA0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdA0.Click, cmdA1.Click, cmdA2.Click, cmdA3.Click, cmdA5.Click, cmdB2.Click, cmdC0.Click
         Dim cbo As Button
@@ -1001,6 +1008,10 @@ Public Class Form1
 
         End If
 
+
+        For Each row As Button In {Me.cmdA0, Me.cmdA1, Me.cmdA2, Me.cmdA3, Me.cmdA5, Me.cmdB2, Me.cmdC0}
+            If row.Text = "On" Then port = 1
+        Next
 
         ' Skip if not analog input.
         ' Enable periodic timing mode.

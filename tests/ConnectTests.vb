@@ -19,6 +19,23 @@ Public Class ConnectTests
             ' The port was closed: Connect opens it again.
             c.Click("cmdConnect")
             Assert.Equal(ConnectCommands, c.Link.Read())
+
+            ' A port that is not there: Connect says why in a message and stays disconnected.
+            c.Click("cmdConnect")
+            c.Link.Read()
+            c.Find(Of ComboBox)("cboPort").Text = c.Link.AppPath & "-gone"
+            Dim message As String = Nothing
+            Using closer As New Timer With {.Interval = 100, .Enabled = True}
+                AddHandler closer.Tick, Sub()
+                                            For Each shown As Form In Application.OpenForms
+                                                If shown IsNot c.Form Then message = shown.Text : shown.Close() : Exit For
+                                            Next
+                                        End Sub
+                c.Click("cmdConnect")
+            End Using
+            Assert.NotNull(message)
+            Assert.Equal("Connect", c.Find(Of Button)("cmdConnect").Text)
+            Assert.False(c.Find(Of GroupBox)("gbPin").Enabled)
         End Using
     End Sub
 

@@ -21,6 +21,12 @@ Public Class PinTests
                 Assert.False(c.Find(Of Button)("cmd" & pin & "_smaller").Enabled)
                 Assert.False(c.Find(Of Button)("cmdPeriod_Run").Enabled)
             Next
+
+            ' Run stays enabled while another row is still on.
+            c.Click("cmdA0")
+            c.Click("cmdC0")
+            c.Click("cmdA0")
+            Assert.True(c.Find(Of Button)("cmdPeriod_Run").Enabled)
         End Using
     End Sub
 

@@ -39,6 +39,20 @@ Public Class ReceiveTests
             c.Link.Send("<TT0r:a0200:e0200>")
             Assert.Equal("", c.Link.Read())
 
+            ' A frame begun after a whole one waits for its end, and is not read with the old bytes.
+            c.Link.Send("<TT0r:a0200:e0200><TT0r:a01")
+            Assert.Equal("", c.Link.Read())
+            c.Link.Send("FF:e0200>")
+            Assert.Equal("", c.Link.Read())
+            Assert.Equal("2.498", c.Find(Of TextBox)("txtA0_input").Text)
+
+            ' A frame longer than 100 characters: the records that fit are read. (Under Mono an
+            ' exception in a BeginInvoke call is lost, so the frame is handed on directly.)
+            c.Form.dataUpdate("<TT0r" & String.Concat(Enumerable.Repeat(":a0100", 17)) & ">")
+            Assert.Equal("(RC20)", c.Link.Read())
+            c.Link.Send("<TT0r:a0200:e0200>")
+            Assert.Equal("(RC21)", c.Link.Read())
+
             c.Link.Send("<TT0r:a0100:e0200>")
             Assert.Equal("(RC20)", c.Link.Read())
             Assert.Equal("1.251", c.Find(Of TextBox)("txtA0_input").Text)
