@@ -685,7 +685,7 @@ Public Class Form1
     ''' Starts or stops periodic sampling. The letters sent after "ACMe:" are the same ones
     ''' ProcessRxData decodes. For example, with A0 and A5 on, "(ACMe:ae)" is written.
     ''' </summary>
-    Private Sub cmdTiming_Run_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPeriod_Run.Click
+    Private Sub cmdPeriod_Run_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPeriod_Run.Click
         Dim port As String
         Dim txtCnt As String
 
@@ -810,13 +810,13 @@ Public Class Form1
     ''' button turns on or any row is still on; Run is enabled only then.
     ''' </summary>
     Private Sub cmdA0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdA0.Click, cmdA1.Click, cmdA2.Click, cmdA3.Click, cmdA5.Click, cmdB2.Click, cmdC0.Click
-        Dim cbo As Button
+        Dim btn As Button
         Dim port As Short
         Dim btn_name As String
 
         port = 0
-        cbo = CType(sender, Button)
-        btn_name = cbo.Name
+        btn = CType(sender, Button)
+        btn_name = btn.Name
 
         If btn_name = Me.cmdA0.Name Then
 
@@ -1028,11 +1028,11 @@ Public Class Form1
     ''' drive, so the caption text is part of the logic.
     ''' </summary>
     Private Sub cmdLarger_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdC2_larger.Click, cmdC6_larger.Click, cmdC7_larger.Click, cmdB1_larger.Click, cmdB0_larger.Click, cmdC1_larger.Click
-        Dim cbo As Button
+        Dim btn As Button
         Dim btn_name As String
 
-        cbo = CType(sender, Button)
-        btn_name = cbo.Name
+        btn = CType(sender, Button)
+        btn_name = btn.Name
 
         If btn_name = Me.cmdC2_larger.Name Then
             If Me.cmdC2_larger.Text = "Off" Then
@@ -1110,11 +1110,11 @@ Public Class Form1
     End Sub
 
     Private Sub cmdSmaller_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdC2_smaller.Click, cmdC7_smaller.Click, cmdB0_smaller.Click, cmdB1_smaller.Click, cmdC6_smaller.Click, cmdC1_smaller.Click
-        Dim cbo As Button
+        Dim btn As Button
         Dim btn_name As String
 
-        cbo = CType(sender, Button)
-        btn_name = cbo.Name
+        btn = CType(sender, Button)
+        btn_name = btn.Name
 
         If btn_name = Me.cmdC2_smaller.Name Then
             If Me.cmdC2_smaller.Text = "Off" Then
