@@ -578,7 +578,6 @@ Public Class Form1
 
         Dim strDig_tmp As String
         Dim sCnv() As Char
-        ReDim sCnv(8)
 
 
         ' Check if string is empty
@@ -1206,7 +1205,7 @@ Public Class Form1
 
     End Sub
 
-    ' Declear delegate for cross-thread operation
+    ' Declare delegate for cross-thread operation
     Delegate Sub StringSubPointer(ByVal Buffer As String)
 
 
